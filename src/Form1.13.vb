@@ -1,6 +1,15 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The enemy slots whose fire patterns Form1.13 reads through a name: Te44 is enemy 44 and
+    ''' Te46 is enemy 46, the same slots that Form1.12 and Form1.14 index by number.
+    ''' </summary>
+    Enum E_Val1_1
+        Te44 = 44
+        Te46 = 46
+    End Enum
+
 ''' <summary>
 ''' Fills slot Kazu1 (0 to 6) only if it is free. A busy slot is left as it is and the call changes
 ''' nothing. Every fill also restarts this pattern's shared fire timer, which sets the burst timing

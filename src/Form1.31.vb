@@ -2,13 +2,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' This is the last valid enemy index, not a count: every loop runs "To ch_Teki1_1_MAX" and
-    ''' index 55 is used directly, so the enemy arrays need 56 slots (0 to 55).
-    ''' </summary>
-    Public Const ch_Teki1_1_MAX As Integer = 54 + 1
-
-
-    ''' <summary>
     ''' The order of steps matters. Enemies move before their shots are spawned and moved, the
     ''' player moves after all enemy work, and the time advances before the number displays draw.
     ''' </summary>

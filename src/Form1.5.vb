@@ -17,10 +17,8 @@ Partial Public Class Form1
         ' directory, not the executable's folder. Starting the game from another directory breaks
         ' every load.
         picTitle01.Image = Image.FromFile("images/Op1.png")
-        ' "Images" and "images" name the same folder only because Windows paths ignore case. Keep
-        ' one spelling if the folder could be used elsewhere.
-        picJikiSelect01.Image = Image.FromFile("Images/Slt1.png")
-        picJikiSelect02.Image = Image.FromFile("Images/Slt1_slp1.png")
+        picJikiSelect01.Image = Image.FromFile("images/Slt1.png")
+        picJikiSelect02.Image = Image.FromFile("images/Slt1_slp1.png")
         picBack1_1.Image = Image.FromFile("images/Back1_1_01.png")
 
         picBack1_1_bd_0_0.Image = Image.FromFile("images/Back1_1_01_bd_0_0.png")
