@@ -38,6 +38,22 @@ Public Module GameForm
         Next
     End Sub
 
+    ''' <summary>
+    ''' Runs one Timer1_Tick and returns the frame it showed in picOnScreen1. DisplayImage runs
+    ''' first in the tick, so the frame shows the state from before this tick's moves.
+    ''' </summary>
+    Public Function Frame(game As Form1) As Bitmap
+        Tick(game)
+        Return CType(CType(GetValue(game, "picOnScreen1"), PictureBox).Image, Bitmap)
+    End Function
+
+    ''' <summary>
+    ''' The colour of the flat placeholder sprite that Form1_Load put into the named PictureBox.
+    ''' </summary>
+    Public Function Colour(game As Form1, pictureBox As String) As Color
+        Return CType(CType(GetValue(game, pictureBox), PictureBox).Image, Bitmap).GetPixel(0, 0)
+    End Function
+
     Public Sub KeyDown(game As Form1, key As Keys)
         GetType(Form1).GetMethod("Form1_KeyDown", Members).Invoke(game, New Object() {game, New KeyEventArgs(key)})
     End Sub
