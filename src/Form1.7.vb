@@ -368,8 +368,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_Py(i) = -5550
                 ch_Jiki1_1_Shot1_1_Active(i) = 0
             End If
-            ' A hit only sets flags. The shot stays active and keeps flying, and Stb is never
-            ' cleared here, so a flag stays 1 once set. The shot box is Px to Px+30 by Py to
+            ' A hit only sets flags. The shot stays active and keeps flying; DisplayImage reads Stb
+            ' on the next tick, destroys enemy j and clears it. The shot box is Px to Px+30 by Py to
             ' Py+30. The enemy box is Px-40 to Px+30 by Py to Py+60, and enemies beyond B1280+100
             ' are skipped.
             For j As Integer = 0 To ch_Teki1_1_MAX

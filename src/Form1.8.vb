@@ -410,6 +410,7 @@ Partial Public Class Form1
                         ch_CoinItem1_1_x(c2_1, c1_1) = -5550
                         ch_CoinItem1_1_y(c2_1, c1_1) = +5550
                         ch_CoinItem1_1_Active2(c2_1, c1_1) = 2
+                        m_Score = m_Score + 10
                     End If
                 End If
 

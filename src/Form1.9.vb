@@ -29,6 +29,12 @@ Partial Public Class Form1
                 ch_Teki1_1_BkfCt1_1(ti1_1) = 0
             End If
 
+            '*** 敵の攻撃フェーズ *** Rt1_1 runs 0 to 140 and wraps; the Set routines fire on its values.
+            ch_Teki1_1_Rt1_1(ti1_1) += 1
+            If ch_Teki1_1_Rt1_1(ti1_1) > 140 Then
+                ch_Teki1_1_Rt1_1(ti1_1) = 0
+            End If
+
 
             ' The spread offsets only change while D2_1D is exactly 1; otherwise they keep their
             ' last values.

@@ -55,7 +55,17 @@ Partial Public Class Form1
                     DrawSized(g, TekiImage(i), ch_Teki1_1_Px(i), ch_Teki1_1_Py(i), ch_Teki1_1_Sx1_1(i), ch_Teki1_1_Sx1_2(i), ch_Teki1_1_Sy1_1(i), ch_Teki1_1_Sy1_2(i))
                 End If
                 If ch_Teki1_1_Active(i) = 1 And ch_Teki1_1_BonBon(i) = 1 Then
+                    ' ぼんぼん: BonBon_Cnt runs 1 to 21. MoveItem1_1 drops the item at 18 and
+                    ' MoveCoinItem1_1 the coins at 20; at 21 the wreck is parked as MoveTeki1_1 parks
+                    ' an enemy that left the field.
+                    If ch_Teki1_1_BonBon_Cnt(i) < 21 Then ch_Teki1_1_BonBon_Cnt(i) += 1
+                    If ch_Teki1_1_BonBon_Cnt(i) = 1 Then m_Score = m_Score + 100
                     DrawBakuhatu(g, ch_Teki1_1_Px(i), ch_Teki1_1_Py(i), ch_Teki1_1_BonBon_Cnt(i))
+                    If ch_Teki1_1_BonBon_Cnt(i) = 21 Then
+                        ch_Teki1_1_Px(i) = 2550
+                        ch_Teki1_1_Py(i) = CInt((B720 - 30) / 2)
+                        ch_Teki1_1_Active(i) = 0
+                    End If
                 End If
             Next
 
@@ -145,8 +155,19 @@ Partial Public Class Form1
                     If ch_Teki1_1_M_Val1_1_0_active(i, j) = 1 And ch_Teki1_1_M_Val1_1_0_bonbon(i, j) = 0 Then
                         DrawSprite(g, picM_Val1_1, ch_Teki1_1_M_Val1_1_0_x(i, j), ch_Teki1_1_M_Val1_1_0_y(i, j))
                     End If
-                    If ch_Teki1_1_M_Val1_1_0_bonbon(i, j) = 1 And ch_Teki1_1_M_Val1_1_0_bonbon_cnt(i, j) >= 1 And ch_Teki1_1_M_Val1_1_0_bonbon_cnt(i, j) <= 8 Then
+                    If ch_Teki1_1_M_Val1_1_0_bonbon(i, j) = 1 Then
+                        ' A missile that a shot reached explodes for 8 ticks, then its slot is parked
+                        ' as MoveTeki1_1_M_Val1_1_0 parks one that left the field.
+                        ch_Teki1_1_M_Val1_1_0_bonbon_cnt(i, j) += 1
                         DrawSprite(g, zayBon((ch_Teki1_1_M_Val1_1_0_bonbon_cnt(i, j) + 1) \ 2 - 1), ch_Teki1_1_M_Val1_1_0_x(i, j), ch_Teki1_1_M_Val1_1_0_y(i, j))
+                        If ch_Teki1_1_M_Val1_1_0_bonbon_cnt(i, j) >= 8 Then
+                            ch_Teki1_1_M_Val1_1_0_x(i, j) = B1280 + 2550
+                            ch_Teki1_1_M_Val1_1_0_y(i, j) = CInt((B720 - 10) / 2)
+                            ch_Teki1_1_M_Val1_1_0_dx(i, j) = 0
+                            ch_Teki1_1_M_Val1_1_0_dy(i, j) = 0
+                            ch_Teki1_1_M_Val1_1_0_active(i, j) = 0
+                            ch_Teki1_1_M_Val1_1_0_bonbon(i, j) = 0
+                        End If
                     End If
                 Next
             Next
@@ -168,6 +189,13 @@ Partial Public Class Form1
             Dim shot As PictureBox = ShotImage(m_Jiki_No, ch_Jiki1_1_Shot1_1_No)
             For i As Integer = 0 To 29
                 If ch_Jiki1_1_Shot1_1_Active(i) = 1 Then DrawSprite(g, shot, ch_Jiki1_1_Shot1_1_Px(i), ch_Jiki1_1_Shot1_1_Py(i))
+                ' A shot that reached enemy j, or one of its missiles, destroys it.
+                For j As Integer = 0 To ch_Teki1_1_MAX
+                    If ch_Jiki1_1_Shot1_1_Stb(i, j) = 1 Then
+                        ch_Teki1_1_BonBon(j) = 1
+                        ch_Jiki1_1_Shot1_1_Stb(i, j) = 0
+                    End If
+                Next
             Next
 
             'ジークフリート（ホーミング）
@@ -189,7 +217,12 @@ Partial Public Class Form1
             If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                 DrawSized(g, jiki, ch_Jiki1_1_Px, ch_Jiki1_1_Py, ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_1, ch_Jiki1_1_Sy1_2)
             End If
-            If ch_Jiki1_1_BonBon = 1 Then DrawBakuhatu(g, ch_Jiki1_1_Px, ch_Jiki1_1_Py, ch_Jiki1_1_BonBon_Cnt)
+            If ch_Jiki1_1_BonBon = 1 Then
+                ' A hit ship explodes for 20 ticks and is then lost until InitData1_1 starts the next round.
+                If ch_Jiki1_1_BonBon_Cnt < 21 Then ch_Jiki1_1_BonBon_Cnt += 1
+                DrawBakuhatu(g, ch_Jiki1_1_Px, ch_Jiki1_1_Py, ch_Jiki1_1_BonBon_Cnt)
+                If ch_Jiki1_1_BonBon_Cnt = 21 Then ch_Jiki1_1_Active = 0
+            End If
 
             '文字
             If m_GameTime < 200 Then
@@ -262,10 +295,12 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' A beam is stretched over the span its hit test uses: x from Px - acnt to Px - 216, y from
-    ''' Py - 20 to Py + 20. While acnt is 216 or less the span is empty and nothing is drawn.
+    ''' An active beam grows by 40 a tick, to 2000, and is stretched over the span its hit test uses:
+    ''' x from Px - acnt to Px - 216, y from Py - 20 to Py + 20. While acnt is 216 or less the span
+    ''' is empty and nothing is drawn.
     ''' </summary>
-    Private Sub DrawBeam(ByVal g As Graphics, ByVal pic As PictureBox, ByVal px As Integer, ByVal py As Integer, ByVal active As Integer, ByVal acnt As Integer)
+    Private Sub DrawBeam(ByVal g As Graphics, ByVal pic As PictureBox, ByVal px As Integer, ByVal py As Integer, ByVal active As Integer, ByRef acnt As Integer)
+        If active = 1 Then acnt = Math.Min(acnt + 40, 2000)
         If active = 1 And acnt > 216 Then g.DrawImage(pic.Image, New Rectangle(px - acnt, py - 20, acnt - 216, 40))
     End Sub
 
