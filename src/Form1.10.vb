@@ -258,7 +258,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_E_Val1_1_0()
         '   変化弾
         For i As Integer = 0 To ch_Teki1_1_MAX
-            ' Seven shots per enemy. Slot 6 marks the burst in the move routine.
+            ' Seven shots per enemy.
             For j As Integer = 0 To 7 - 1
                 ch_Teki1_1_E_Val1_1_0_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_0_y(i, j) = 0
@@ -349,9 +349,9 @@ Partial Public Class Form1
 
 
                 '   消去
-                If (ch_Teki1_1_E_Val1_1_0_x(i, 6) <= -30 Or ch_Teki1_1_E_Val1_1_0_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_0_y(i, 6) <= -60 Or ch_Teki1_1_E_Val1_1_0_y(i, 6) >= B720 + 60) Then
-                    ' The whole burst clears once its last shot, slot 6, leaves. Unlike the
-                    ' straight types, cnt is left alone here.
+                If (ch_Teki1_1_E_Val1_1_0_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_0_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_0_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_0_y(i, j) >= B720 + 60) Then
+                    ' Each shot clears once it leaves. Unlike the straight types, cnt is left
+                    ' alone here.
                     ch_Teki1_1_E_Val1_1_0_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_0_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_0_dx(i, j) = 0
@@ -387,8 +387,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_E_Val1_1_1()
         '   青針_3
         For i As Integer = 0 To ch_Teki1_1_MAX
-            ' Same layout as the aimed type above: seven shots per enemy, with slot 6 marking the
-            ' burst.
+            ' Same layout as the aimed type above: seven shots per enemy.
             For j As Integer = 0 To 7 - 1
                 ch_Teki1_1_E_Val1_1_1_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_1_y(i, j) = 0
@@ -472,7 +471,7 @@ Partial Public Class Form1
                 End If
 
                 '   消去
-                If (ch_Teki1_1_E_Val1_1_1_x(i, 6) <= -30 Or ch_Teki1_1_E_Val1_1_1_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_1_y(i, 6) <= -60 Or ch_Teki1_1_E_Val1_1_1_y(i, 6) >= B720 + 60) Then
+                If (ch_Teki1_1_E_Val1_1_1_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_1_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_1_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_1_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_E_Val1_1_1_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_1_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_1_dx(i, j) = 0

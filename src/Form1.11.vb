@@ -19,7 +19,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Advances each active shot by one frame, clears the whole burst once its last shot is off
+    ''' Advances each active shot by one frame, clears each shot once it is off
     ''' screen, then tests each shot against the ship. A shot that crosses the margin this frame is
     ''' parked before the hit test reaches it.
     ''' </summary>
@@ -35,10 +35,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_2_x(i, j) += CInt(ch_Teki1_1_E_Val1_1_2_dx(i, j) * Math.Cos(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_2_y(i, j) += CInt(ch_Teki1_1_E_Val1_1_2_dy(i, j) * Math.Sin(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
                 End If
-                ' Only slot 6, the last shot of the burst, is tested, but slot j is the one
-                ' cleared. So all seven shots of enemy i are cleared together once that shot is 30
-                ' past either x limit or 60 past either y limit.
-                If (ch_Teki1_1_E_Val1_1_2_x(i, 6) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_2_y(i, 6) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(i, 6) >= B720 + 60) Then
+                ' Slot j is cleared once it is 30 past either x limit or 60 past either y limit.
+                If (ch_Teki1_1_E_Val1_1_2_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_2_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(i, j) >= B720 + 60) Then
                     ' -5550 parks the shot far outside the screen. Being negative, it also fails
                     ' the x > 0 gate below.
                     ch_Teki1_1_E_Val1_1_2_x(i, j) = -5550
@@ -141,9 +139,7 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_3_x(i, j) += CInt(ch_Teki1_1_E_Val1_1_3_dx(i, j) * Math.Cos(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_3_y(i, j) += CInt(ch_Teki1_1_E_Val1_1_3_dy(i, j) * Math.Sin(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                 End If
-                ' Only slot 6 decides when the burst is cleared; every slot of enemy i is cleared
-                ' with it.
-                If (ch_Teki1_1_E_Val1_1_3_x(i, 6) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, 6) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, 6) >= B720 + 60) Then
+                If (ch_Teki1_1_E_Val1_1_3_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_E_Val1_1_3_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_3_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_3_dx(i, j) = 0
@@ -229,8 +225,7 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_4_x(i, j) += CInt(ch_Teki1_1_E_Val1_1_4_dx(i, j) * Math.Cos(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_4_y(i, j) += CInt(ch_Teki1_1_E_Val1_1_4_dy(i, j) * Math.Sin(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                 End If
-                ' Only slot 6 decides when the burst is cleared.
-                If (ch_Teki1_1_E_Val1_1_4_x(i, 6) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, 6) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, 6) >= B720 + 60) Then
+                If (ch_Teki1_1_E_Val1_1_4_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_E_Val1_1_4_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_4_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_4_dx(i, j) = 0
@@ -315,8 +310,7 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_5_x(i, j) += CInt(ch_Teki1_1_E_Val1_1_5_dx(i, j) * Math.Cos(2.6179938779914944 + ch_Teki1_1_E_Val1_1_5_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_5_y(i, j) += CInt(ch_Teki1_1_E_Val1_1_5_dy(i, j) * Math.Sin(2.6179938779914944 + ch_Teki1_1_E_Val1_1_5_dr(i, j)))
                 End If
-                ' Only slot 6 decides when the burst is cleared.
-                If (ch_Teki1_1_E_Val1_1_5_x(i, 6) <= -30 Or ch_Teki1_1_E_Val1_1_5_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_5_y(i, 6) <= -60 Or ch_Teki1_1_E_Val1_1_5_y(i, 6) >= B720 + 60) Then
+                If (ch_Teki1_1_E_Val1_1_5_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_5_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_5_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_5_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_E_Val1_1_5_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_5_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_5_dx(i, j) = 0

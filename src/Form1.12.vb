@@ -5,7 +5,7 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
 	''' <summary>
-	''' Moves every enemy's seven-bullet volley, retires it once bullet 6 leaves the margin, and
+	''' Moves every enemy's seven-bullet volley, retires each bullet once it leaves the margin, and
 	''' marks the ship hit on contact.
 	''' </summary>
 	Public Sub MoveTeki1_1_E_Val1_1_6()
@@ -27,14 +27,12 @@ Partial Public Class Form1
 
                 End If
 
-                ' Only bullet 6, the last one of the volley, is tested here, but the current
-                ' Index1 slot is the one cleared. So all seven bullets of this enemy retire
-                ' together once bullet 6 is 30 px past either side or 60 px past the top or
-                ' bottom.
-                If ch_Teki1_1_E_Val1_1_6_x(Index0, 6) <= -30 Or _
-                    ch_Teki1_1_E_Val1_1_6_x(Index0, 6) >= B1280 + 30 Or _
-                    ch_Teki1_1_E_Val1_1_6_y(Index0, 6) <= -60 Or _
-                    ch_Teki1_1_E_Val1_1_6_y(Index0, 6) >= B720 + 60 Then
+                ' The current Index1 bullet retires once it is 30 px past either side or 60 px
+                ' past the top or bottom.
+                If ch_Teki1_1_E_Val1_1_6_x(Index0, Index1) <= -30 Or _
+                    ch_Teki1_1_E_Val1_1_6_x(Index0, Index1) >= B1280 + 30 Or _
+                    ch_Teki1_1_E_Val1_1_6_y(Index0, Index1) <= -60 Or _
+                    ch_Teki1_1_E_Val1_1_6_y(Index0, Index1) >= B720 + 60 Then
 
 
                     ' Parking at -5550 keeps the slot out of the x > 0 hit test below and beyond
@@ -202,9 +200,7 @@ Partial Public Class Form1
 					
 				End If
 				
-				' As in the other volleys, bullet 6 alone decides when the whole volley of this
-				' enemy retires.
-				If ch_Teki1_1_E_Val1_1_7_x(Index0, 6) <= -30 Or ch_Teki1_1_E_Val1_1_7_x(Index0, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_7_y(Index0, 6) <= -60 Or ch_Teki1_1_E_Val1_1_7_y(Index0, 6) >= B720 + 60 Then
+				If ch_Teki1_1_E_Val1_1_7_x(Index0, Index1) <= -30 Or ch_Teki1_1_E_Val1_1_7_x(Index0, Index1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_7_y(Index0, Index1) <= -60 Or ch_Teki1_1_E_Val1_1_7_y(Index0, Index1) >= B720 + 60 Then
 					
 					ch_Teki1_1_E_Val1_1_7_x(Index0, Index1) = -5550
 					ch_Teki1_1_E_Val1_1_7_y(Index0, Index1) = -5550
@@ -338,7 +334,7 @@ Partial Public Class Form1
 					
 				End If
 				
-				If ch_Teki1_1_E_Val1_1_8_x(Index0, 6) <= -30 Or ch_Teki1_1_E_Val1_1_8_x(Index0, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_8_y(Index0, 6) <= -60 Or ch_Teki1_1_E_Val1_1_8_y(Index0, 6) >= B720 + 60 Then
+				If ch_Teki1_1_E_Val1_1_8_x(Index0, Index1) <= -30 Or ch_Teki1_1_E_Val1_1_8_x(Index0, Index1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_8_y(Index0, Index1) <= -60 Or ch_Teki1_1_E_Val1_1_8_y(Index0, Index1) >= B720 + 60 Then
 					
 					ch_Teki1_1_E_Val1_1_8_x(Index0, Index1) = -5550
 					ch_Teki1_1_E_Val1_1_8_y(Index0, Index1) = -5550

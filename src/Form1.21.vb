@@ -183,8 +183,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same steps as MoveTeki1_1_Te55_E_Val1_1_4, done for each enemy row j: move, clear on the
-    ''' row's slot 6, then the hit test.
+    ''' Same steps as MoveTeki1_1_Te55_E_Val1_1_4, done for each enemy row j: move, clear each
+    ''' slot that left, then the hit test.
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_0()
         Dim i As Integer
@@ -199,9 +199,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_0_y(k, i) = ch_Teki1_1_L_Val1_8_b_1_1_0_y(k, i) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_0_dy(j, i) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_0_dr(j, i)))
                 End If
 
-                ' Slot 6 of row j decides for the whole row, so one enemy's seven bullets are
-                ' cleared together without affecting other rows.
-                If ch_Teki1_1_L_Val1_8_b_1_1_0_x(j, 6) <= -1 * (30) Or ch_Teki1_1_L_Val1_8_b_1_1_0_x(j, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_0_y(j, 6) <= -1 * (60) Or ch_Teki1_1_L_Val1_8_b_1_1_0_y(j, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_0_x(j, i) <= -1 * (30) Or ch_Teki1_1_L_Val1_8_b_1_1_0_x(j, i) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_0_y(j, i) <= -1 * (60) Or ch_Teki1_1_L_Val1_8_b_1_1_0_y(j, i) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_0_x(j, i) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_0_y(j, i) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_0_dx(j, i) = 0
@@ -309,7 +307,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_1_y(k, i) = ch_Teki1_1_L_Val1_8_b_1_1_1_y(k, i) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_1_dy(j, i) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_1_dr(j, i)))
                 End If
 
-                If ch_Teki1_1_L_Val1_8_b_1_1_1_x(j, 6) <= -1 * (30) Or ch_Teki1_1_L_Val1_8_b_1_1_1_x(j, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_1_y(j, 6) <= -1 * (60) Or ch_Teki1_1_L_Val1_8_b_1_1_1_y(j, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_1_x(j, i) <= -1 * (30) Or ch_Teki1_1_L_Val1_8_b_1_1_1_x(j, i) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_1_y(j, i) <= -1 * (60) Or ch_Teki1_1_L_Val1_8_b_1_1_1_y(j, i) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_1_x(j, i) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_1_y(j, i) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_1_dx(j, i) = 0
@@ -409,7 +407,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_2_y(k, i) = ch_Teki1_1_L_Val1_8_b_1_1_2_y(k, i) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_2_dy(j, i) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_2_dr(j, i)))
                 End If
 
-                If ch_Teki1_1_L_Val1_8_b_1_1_2_x(j, 6) <= -1 * (30) Or ch_Teki1_1_L_Val1_8_b_1_1_2_x(j, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_2_y(j, 6) <= -1 * (60) Or ch_Teki1_1_L_Val1_8_b_1_1_2_y(j, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_2_x(j, i) <= -1 * (30) Or ch_Teki1_1_L_Val1_8_b_1_1_2_x(j, i) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_2_y(j, i) <= -1 * (60) Or ch_Teki1_1_L_Val1_8_b_1_1_2_y(j, i) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_2_x(j, i) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_2_y(j, i) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_2_dx(j, i) = 0

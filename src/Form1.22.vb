@@ -37,10 +37,9 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_3_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_3_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_3_dr(kz0, kz1))))
                 End If
 
-                ' The bounds test reads slot 6 for every kz1. All seven shots of one enemy are
-                ' retired together while slot 6 is outside the band of -30 to B1280 + 30 in x and
+                ' Each shot is retired once it is outside the band of -30 to B1280 + 30 in x and
                 ' -60 to B720 + 60 in y.
-                If ch_Teki1_1_L_Val1_8_b_1_1_3_x(kz0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_x(kz0, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(kz0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(kz0, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_3_x(kz0, kz1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_x(kz0, kz1) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(kz0, kz1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(kz0, kz1) >= B720 + 60 Then
                     ' The shot is parked at -5550, which is below both lower bounds. The x > 0
                     ' gate then keeps it out of the hit test.
                     ch_Teki1_1_L_Val1_8_b_1_1_3_x(kz0, kz1) = -5550
@@ -132,9 +131,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_4_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_4_dr(kz0, kz1))))
                 End If
 
-                ' Slot 6 decides retirement for the whole fan of this enemy, as in the _1_1_3
-                ' routine.
-                If ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, kz1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, kz1) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, kz1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, kz1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, kz1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, kz1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_4_dx(kz0, kz1) = 0
@@ -200,7 +197,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(kz0, kz1))))
                 End If
 
-                If ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, kz1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, kz1) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, kz1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, kz1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, kz1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, kz1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_5_dx(kz0, kz1) = 0
@@ -266,7 +263,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(kz0, kz1))))
                 End If
 
-                If ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, kz1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, kz1) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, kz1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, kz1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, kz1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, kz1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_6_dx(kz0, kz1) = 0

@@ -27,9 +27,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_7_x(i, j) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_7_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_7_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_7_y(i, j) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_7_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_7_dr(i, j)))
                 End If
-                ' The bounds test reads shot 6, not shot j, so all seven shots of a stream are
-                ' cleared together, based only on where shot 6 is.
-                If ch_Teki1_1_L_Val1_8_b_1_1_7_x(i, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(i, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(i, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_7_x(i, j) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_x(i, j) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(i, j) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(i, j) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_7_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_7_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_7_dx(i, j) = 0
@@ -122,8 +120,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, j) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_8_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_8_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, j) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_8_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_8_dr(i, j)))
                 End If
-                ' As in the other stream, shot 6 alone decides when all seven slots are cleared.
-                If ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, 6) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, j) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, j) >= B1280 + 30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, j) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, j) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_8_dx(i, j) = 0
