@@ -131,9 +131,9 @@ Partial Public Class Form1
         '@•
         picE_Val1_1.Image = Image.FromFile("images/E_Val1_1.png")
         picE_Val1_3.Image = Image.FromFile("images/E_Val1_3.png")
-        picE_Val1_3.Image = Image.FromFile("images/E_Val1_4.png")
-        picE_Val1_4.Image = Image.FromFile("images/E_Val1_5.png")
-        picE_Val1_5.Image = Image.FromFile("images/E_Val1_6.png")
+        picE_Val1_4.Image = Image.FromFile("images/E_Val1_4.png")
+        picE_Val1_5.Image = Image.FromFile("images/E_Val1_5.png")
+        picE_Val1_6.Image = Image.FromFile("images/E_Val1_6.png")
 
         '^M
         picM_Val1_1.Image = Image.FromFile("images/M_Val1_1.png")
