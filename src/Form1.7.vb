@@ -3,6 +3,8 @@ Option Explicit On
 Partial Public Class Form1
     Inherits Form
 
+    Private Shared ReadOnly s_KumoRnd As New Random()
+
 
     Private Sub MoveBack1_1()  '通常の背景移動 遠景の山地形用（センターの山）
         ' Time 200 is the start tick; the ship and the title image are also placed at this tick.
@@ -63,7 +65,7 @@ Partial Public Class Form1
         ' the same call that finds it free, so all 16 slots enter together on the first call after
         ' InitKumo1_1_0.
         If m_Back_No = 1 Or m_Back_No = 2 Then
-            Dim m_Rnd As New Random()
+            Dim m_Rnd As Random = s_KumoRnd
             For i As Integer = 0 To 15
                 If ch_Kumo1_1_0_Active(i) = 0 Then
                     ch_Kumo1_1_0_Px(i) = B1280 + 100
@@ -102,7 +104,7 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveKumo1_1_1() '雲1_1_1の移動。夜空の星用なので未登録
         If m_Back_No = 1 Or m_Back_No = 2 Then
-            Dim m_Rnd As New Random()
+            Dim m_Rnd As Random = s_KumoRnd
             For i As Integer = 0 To 15
                 If ch_Kumo1_1_1_Active(i) = 0 Then
                     ch_Kumo1_1_1_Px(i) = B1280 + 100
