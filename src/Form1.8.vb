@@ -446,7 +446,7 @@ Partial Public Class Form1
     ''' starts at x = -200 with a random y.
     ''' </summary>
     Private Sub PutTeki1_1(ByVal ti1_1 As Integer, ByVal ADD_DX As Integer, ByVal ADD_DY As Integer)
-        Dim ran1_1 As New Random
+        Static ran1_1 As New Random
         If ch_Teki1_1_Active(ti1_1) = 0 Then
             ch_Teki1_1_Px(ti1_1) = -200
             ' Next(B720 - 30) returns 0 to B720 - 31, which keeps the 30 pixel enemy box inside
