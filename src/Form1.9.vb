@@ -136,7 +136,7 @@ Partial Public Class Form1
                         If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = 19 Then
                             If ch_Teki1_1_Px(ti1_1) <= B1280 - 200 Then
                                 ch_Teki1_1_Dx(ti1_1) = 0
-                                ch_Teki1_1_Dy(ti1_1) = 16
+                                ch_Teki1_1_Dy(ti1_1) = -16
                             End If
                             ' This mirrors the even case. With B720 = 720 and m_Back_No = 2, odd
                             ' turrets turn diagonal once Py falls to 679 and go flat at 469.
