@@ -72,8 +72,8 @@ Partial Public Class Form1
             ' least 29.
             For i = 0 To 29
                 ' An unused shot sits at (-5550, -5550), which is -111 × 50 on both axes.
-                ch_Jiki1_1_Shot1_1_Px(i) = CInt(-111 * 50)
-                ch_Jiki1_1_Shot1_1_Py(i) = CInt(-111 * 50)
+                ch_Jiki1_1_Shot1_1_Px(i) = -111 * 50
+                ch_Jiki1_1_Shot1_1_Py(i) = -111 * 50
                 ch_Jiki1_1_Shot1_1_Dx(i) = 0
                 ch_Jiki1_1_Shot1_1_Dy(i) = 0
                 ch_Jiki1_1_Shot1_1_Active(i) = 0
@@ -96,32 +96,32 @@ Partial Public Class Form1
             '有限loop
             For jj = 0 To 20
                 '有限loop
-                sp_bl_1y_Ray2_ww1_x(ii, jj) = CDbl(-1.0# * 51 * 50)
-                sp_bl_1y_Ray2_ww1_y(ii, jj) = CDbl(-71 * 50)
+                sp_bl_1y_Ray2_ww1_x(ii, jj) = -1.0# * 51 * 50
+                sp_bl_1y_Ray2_ww1_y(ii, jj) = -71 * 50
                 sp_bl_1y_Ray2_ww1_active(ii, jj) = 0
-                bl_Ray2_ww1_Dr(ii, jj) = CDbl(0)
-                bl_Ray2_ww1_Dr2(ii, jj) = CDbl(0)
-                bl_Ray2_ww1_D_Mt(ii, jj) = CDbl(0)
-                bl_Ray2_ww1_dx(ii, jj) = CDbl(0)
-                bl_Ray2_ww1_dy(ii, jj) = CDbl(0)
-                sp_bl_1y_Ray2_ww1_rot(ii, jj) = CDbl(0)
-                bl_Ray2_ww1_D_Mv(ii, jj) = CDbl(0)
+                bl_Ray2_ww1_Dr(ii, jj) = 0
+                bl_Ray2_ww1_Dr2(ii, jj) = 0
+                bl_Ray2_ww1_D_Mt(ii, jj) = 0
+                bl_Ray2_ww1_dx(ii, jj) = 0
+                bl_Ray2_ww1_dy(ii, jj) = 0
+                sp_bl_1y_Ray2_ww1_rot(ii, jj) = 0
+                bl_Ray2_ww1_D_Mv(ii, jj) = 0
             Next
             bl_Ray2_ww1_Set_Active(ii) = 0
             bl_Ray2_ww1_St(ii) = 0
-            bl_Ray2_ww1_On(ii) = CDbl(0)
-            ch_jiki1_Ray2_ww1_x(ii) = CDbl(-1.0# * 51 * 50)
-            ch_jiki1_Ray2_ww1_y(ii) = CDbl(-71 * 50)
-            bl_Ray2_ww1_Suugi100(ii) = CDbl(0)
-            bl_Ray2_ww1_Suugi100_2(ii) = CDbl(0)
+            bl_Ray2_ww1_On(ii) = 0
+            ch_jiki1_Ray2_ww1_x(ii) = -1.0# * 51 * 50
+            ch_jiki1_Ray2_ww1_y(ii) = -71 * 50
+            bl_Ray2_ww1_Suugi100(ii) = 0
+            bl_Ray2_ww1_Suugi100_2(ii) = 0
         Next
 
         ' Lock markers start at x = -5550 and y = +5550. Here y is positive, unlike the shot
         ' slots, where both coordinates are -5550.
         For ii = 0 To ch_Teki1_1_MAX
             '有限loop
-            ch_Jiki1_1_Lock1_1_x(ii) = CInt(-111 * 50)
-            ch_Jiki1_1_Lock1_1_y(ii) = CInt(111 * 50)
+            ch_Jiki1_1_Lock1_1_x(ii) = -111 * 50
+            ch_Jiki1_1_Lock1_1_y(ii) = 111 * 50
             ch_Jiki1_1_Lock1_1_cnt(ii) = 0
             ch_Jiki1_1_Lock1_1_cn(ii) = 0
             ch_Jiki1_1_Lock1_1_Active(ii) = 0
@@ -132,7 +132,7 @@ Partial Public Class Form1
         For ii = 0 To ch_Teki1_1_MAX
             '有限loop
 
-            ch_Teki1_1_Px(ii) = CInt(CInt(1.0# * 51 * 50))
+            ch_Teki1_1_Px(ii) = CInt(1.0# * 51 * 50)
             ch_Teki1_1_Py(ii) = CInt((B720 - (10 * 3)) / 2)
             ch_Teki1_1_Dx(ii) = 0
             ch_Teki1_1_Dy(ii) = 0
@@ -234,51 +234,51 @@ Partial Public Class Form1
             '有限loop
             For jj = 0 To 36
                 '有限loop
-                ch_Teki1_1_Val36_1_1_1_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_1_1_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_1_1_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_1_1_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_1_1_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_1_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_1_acnt(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_1_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_1_2_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_1_2_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_1_2_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_1_2_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_1_2_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_2_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_2_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_1_3_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_1_3_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_1_3_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_1_3_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_1_3_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_3_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_3_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_1_4_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_1_4_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_1_4_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_1_4_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_1_4_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_4_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_1_4_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_2_1_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_2_1_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_2_1_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_2_1_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_2_1_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_1_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_1_acnt(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_1_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_2_2_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_2_2_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_2_2_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_2_2_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_2_2_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_2_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_2_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_2_3_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_2_3_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_2_3_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_2_3_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_2_3_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_3_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_3_active(ii, jj) = 0
-                ch_Teki1_1_Val36_1_2_4_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36_1_2_4_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36_1_2_4_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36_1_2_4_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36_1_2_4_dx(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_4_dy(ii, jj) = 0
                 ch_Teki1_1_Val36_1_2_4_active(ii, jj) = 0
 
-                ch_Teki1_1_Val36e_1_1_x(ii, jj) = CInt(-51 * 50)
-                ch_Teki1_1_Val36e_1_1_y(ii, jj) = CInt(-71 * 50)
+                ch_Teki1_1_Val36e_1_1_x(ii, jj) = -51 * 50
+                ch_Teki1_1_Val36e_1_1_y(ii, jj) = -71 * 50
                 ch_Teki1_1_Val36e_1_1_dx(ii, jj) = 0
                 ch_Teki1_1_Val36e_1_1_dy(ii, jj) = 0
                 ch_Teki1_1_Val36e_1_1_acnt(ii, jj) = 0
@@ -321,8 +321,8 @@ Partial Public Class Form1
             '有限loop
             For jj = 0 To 0
                 '有限loop
-                ch_Item1_1_x(ii, jj) = CInt(-111 * 50)
-                ch_Item1_1_y(ii, jj) = CInt(111 * 50)
+                ch_Item1_1_x(ii, jj) = -111 * 50
+                ch_Item1_1_y(ii, jj) = 111 * 50
                 ch_Item1_1_dx(ii, jj) = 0
                 ch_Item1_1_dy(ii, jj) = 0
                 ch_Item1_1_cnt1_1(ii, jj) = 0
@@ -338,8 +338,8 @@ Partial Public Class Form1
             '有限loop
             For jj = 0 To 7
                 '有限loop
-                ch_CoinItem1_1_x(ii, jj) = CInt(-111 * 50)
-                ch_CoinItem1_1_y(ii, jj) = CInt(111 * 50)
+                ch_CoinItem1_1_x(ii, jj) = -111 * 50
+                ch_CoinItem1_1_y(ii, jj) = 111 * 50
                 ch_CoinItem1_1_dx(ii, jj) = 0
                 ch_CoinItem1_1_dy(ii, jj) = 0
                 ch_CoinItem1_1_cnt1_1(ii, jj) = 0
