@@ -15,7 +15,7 @@ Partial Public Class Form1
     Public Sub Init_Teki1_1_E_K_Val0_1_0()
         '   통상탄
         For i As Integer = 0 To 19
-            For j As Integer = 0 To 3 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_K_Val0_1_0_MAX
                 ' Idle slots park at -5550, off screen, so the x > 0 guard in the move routine
                 ' keeps them from hitting the player.
                 ch_Teki1_1_E_K_Val0_1_0_x(i, j) = -5550
@@ -93,7 +93,7 @@ Partial Public Class Form1
         For i As Integer = 0 To 19
             ' Only active shots move, but the despawn and hit tests below run for every slot, idle
             ' ones included.
-            For j As Integer = 0 To 3 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_K_Val0_1_0_MAX
                 '   移動
                 If (ch_Teki1_1_E_K_Val0_1_0_active(i, j) = 1) Then
                     '   速度
@@ -145,7 +145,7 @@ Partial Public Class Form1
         For i As Integer = 0 To ch_Teki1_1_MAX
             ' Five shots per enemy. The move routine uses slot 4 as the marker for the whole
             ' burst.
-            For j As Integer = 0 To 5 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val0_1_0_MAX
                 ' Idle slots start at 0 here rather than -5550. The x > 0 hit guard still excludes
                 ' them, and 0 is inside the despawn bounds.
                 ch_Teki1_1_E_Val0_1_0_x(i, j) = 0
@@ -211,7 +211,7 @@ Partial Public Class Form1
 
         '   Teki
         For i As Integer = 0 To ch_Teki1_1_MAX
-            For j As Integer = 0 To 5 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val0_1_0_MAX
                 '   移動
                 If (ch_Teki1_1_E_Val0_1_0_active(i, j) = 1) Then
                     '   速度
@@ -259,7 +259,7 @@ Partial Public Class Form1
         '   変化弾
         For i As Integer = 0 To ch_Teki1_1_MAX
             ' Seven shots per enemy.
-            For j As Integer = 0 To 7 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val1_1_0_MAX
                 ch_Teki1_1_E_Val1_1_0_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_0_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_0_dx(i, j) = 0
@@ -339,7 +339,7 @@ Partial Public Class Form1
         For i As Integer = 0 To ch_Teki1_1_MAX
             ' Each step is rounded with CInt, so a per-step component under 0.5 in size is lost.
             ' Shallow aims therefore travel flatter than the stored angle.
-            For j As Integer = 0 To 7 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val1_1_0_MAX
                 '   移動
                 If (ch_Teki1_1_E_Val1_1_0_active(i, j) = 1) Then
                     '   変化
@@ -388,7 +388,7 @@ Partial Public Class Form1
         '   青針_3
         For i As Integer = 0 To ch_Teki1_1_MAX
             ' Same layout as the aimed type above: seven shots per enemy.
-            For j As Integer = 0 To 7 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val1_1_1_MAX
                 ch_Teki1_1_E_Val1_1_1_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_1_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_1_dx(i, j) = 0
@@ -462,7 +462,7 @@ Partial Public Class Form1
         For i As Integer = 0 To ch_Teki1_1_MAX
             ' Identical to the aimed type, except the move adds 170 degrees instead of 180, so
             ' each shot flies 10 degrees off the line to the player.
-            For j As Integer = 0 To 7 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val1_1_1_MAX
                 '   移動
                 If (ch_Teki1_1_E_Val1_1_1_active(i, j) = 1) Then
                     '   変化
@@ -504,7 +504,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_E_Val1_1_2()
         '   変化弾
         For i As Integer = 0 To ch_Teki1_1_MAX
-            For j As Integer = 0 To 7 - 1
+            For j As Integer = 0 To ch_Teki1_1_E_Val1_1_2_MAX
                 ch_Teki1_1_E_Val1_1_2_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_2_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_2_dx(i, j) = 0

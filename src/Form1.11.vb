@@ -26,7 +26,7 @@ Partial Public Class Form1
     Sub MoveTeki1_1_E_Val1_1_2()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_2_MAX
                 If (ch_Teki1_1_E_Val1_1_2_active(i, j) = 1) Then
                     ' dr points from the ship to the shot. Adding 3.316 rad (190°, π + 10°) turns
                     ' it back toward the ship, tilted 10°. CInt rounds each component every frame,
@@ -70,7 +70,7 @@ Partial Public Class Form1
     Sub InitTeki1_1_E_Val1_1_3()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_3_MAX
                 ch_Teki1_1_E_Val1_1_3_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_3_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_3_dx(i, j) = 0
@@ -132,7 +132,7 @@ Partial Public Class Form1
     Sub MoveTeki1_1_E_Val1_1_3()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_3_MAX
                 If (ch_Teki1_1_E_Val1_1_3_active(i, j) = 1) Then
                     ' 2.793 rad is 160°, π - 20°. Shots leave 20° off the aim line, on the
                     ' opposite side from pattern _1_2's 10° tilt.
@@ -165,7 +165,7 @@ Partial Public Class Form1
     Sub InitTeki1_1_E_Val1_1_4()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_4_MAX
                 ch_Teki1_1_E_Val1_1_4_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_4_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_4_dx(i, j) = 0
@@ -218,7 +218,7 @@ Partial Public Class Form1
     Sub MoveTeki1_1_E_Val1_1_4()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_4_MAX
                 If (ch_Teki1_1_E_Val1_1_4_active(i, j) = 1) Then
                     ' 3.491 rad is 200°, π + 20°. The tilt is on the same side as pattern _1_2's
                     ' 10°, twice as far.
@@ -251,7 +251,7 @@ Partial Public Class Form1
     Sub InitTeki1_1_E_Val1_1_5()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_5_MAX
                 ch_Teki1_1_E_Val1_1_5_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_5_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_5_dx(i, j) = 0
@@ -303,7 +303,7 @@ Partial Public Class Form1
     Sub MoveTeki1_1_E_Val1_1_5()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_5_MAX
                 If (ch_Teki1_1_E_Val1_1_5_active(i, j) = 1) Then
                     ' 2.618 rad is 150°, π - 30°. This is the widest tilt of these patterns, on
                     ' the same side as pattern _1_3.
@@ -336,7 +336,7 @@ Partial Public Class Form1
     Sub InitTeki1_1_E_Val1_1_6()
         Dim i As Integer, j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_E_Val1_1_6_MAX
                 ch_Teki1_1_E_Val1_1_6_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_6_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_6_dx(i, j) = 0

@@ -15,7 +15,7 @@ Partial Public Class Form1
 		
         For Index0 = 0 To ch_Teki1_1_MAX
 
-            For Index1 = 0 To 6
+            For Index1 = 0 To ch_Teki1_1_E_Val1_1_6_MAX
 
                 If ch_Teki1_1_E_Val1_1_6_active(Index0, Index1) = 1 Then
 
@@ -88,7 +88,7 @@ Partial Public Class Form1
 		
         For Index0 = 0 To ch_Teki1_1_MAX
 
-            For Index1 = 0 To 6
+            For Index1 = 0 To ch_Teki1_1_E_Val1_1_7_MAX
 
                 ch_Teki1_1_E_Val1_1_7_x(Index0, Index1) = 0
                 ch_Teki1_1_E_Val1_1_7_y(Index0, Index1) = 0
@@ -189,7 +189,7 @@ Partial Public Class Form1
 		
 		For Index0 = 0 To ch_Teki1_1_MAX
 			
-			For Index1 = 0 To 6
+			For Index1 = 0 To ch_Teki1_1_E_Val1_1_7_MAX
 				
 				If ch_Teki1_1_E_Val1_1_7_active(Index0, Index1) = 1 Then
 					
@@ -235,7 +235,7 @@ Partial Public Class Form1
 		
         For Index0 = 0 To ch_Teki1_1_MAX
 
-            For Index1 = 0 To 6
+            For Index1 = 0 To ch_Teki1_1_E_Val1_1_8_MAX
 
                 ch_Teki1_1_E_Val1_1_8_x(Index0, Index1) = 0
                 ch_Teki1_1_E_Val1_1_8_y(Index0, Index1) = 0
@@ -323,7 +323,7 @@ Partial Public Class Form1
 		
 		For Index0 = 0 To ch_Teki1_1_MAX
 			
-			For Index1 = 0 To 6
+			For Index1 = 0 To ch_Teki1_1_E_Val1_1_8_MAX
 				
 				If ch_Teki1_1_E_Val1_1_8_active(Index0, Index1) = 1 Then
 					
@@ -370,7 +370,7 @@ Partial Public Class Form1
 		
 		Dim Index0 As Integer
 		
-        For Index0 = 0 To 6
+        For Index0 = 0 To ch_Teki1_1_Te44_E_Val1_1_0_MAX
 
             ch_Teki1_1_Te44_E_Val1_1_0_x(Index0) = 0
             ch_Teki1_1_Te44_E_Val1_1_0_y(Index0) = 0
@@ -464,7 +464,7 @@ Partial Public Class Form1
 		
 		Dim Index As Integer
 		
-        For Index = 0 To 6
+        For Index = 0 To ch_Teki1_1_Te44_E_Val1_1_0_MAX
 
             If ch_Teki1_1_Te44_E_Val1_1_0_active(Index) = 1 Then
 
@@ -517,7 +517,7 @@ Partial Public Class Form1
 		
 		Dim Index0 As Integer
 		
-        For Index0 = 0 To 6
+        For Index0 = 0 To ch_Teki1_1_Te44_E_Val1_1_1_MAX
 
             ch_Teki1_1_Te44_E_Val1_1_1_x(Index0) = 0
             ch_Teki1_1_Te44_E_Val1_1_1_y(Index0) = 0
@@ -603,7 +603,7 @@ Partial Public Class Form1
 		
 		Dim Index As Integer
 		
-        For Index = 0 To 6
+        For Index = 0 To ch_Teki1_1_Te44_E_Val1_1_1_MAX
 
             If ch_Teki1_1_Te44_E_Val1_1_1_active(Index) = 1 Then
 
@@ -656,7 +656,7 @@ Partial Public Class Form1
 		
 		Dim Index0 As Integer
 		
-        For Index0 = 0 To 6
+        For Index0 = 0 To ch_Teki1_1_Te44_E_Val1_1_2_MAX
 
             ch_Teki1_1_Te44_E_Val1_1_2_x(Index0) = 0
             ch_Teki1_1_Te44_E_Val1_1_2_y(Index0) = 0

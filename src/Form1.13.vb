@@ -100,7 +100,7 @@ Public Sub MoveTeki1_1_Te44_E_Val1_1_2()
 
     ' The off-screen and hit tests below run for every slot, active or not. Idle slots are kept
     ' out of them only by their coordinates: 0 after Init, -5550 after leaving the screen.
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te44_E_Val1_1_2_MAX
         '使用中？
         If (ch_Teki1_1_Te44_E_Val1_1_2_active(Kazu1) = 1) Then
 
@@ -157,7 +157,7 @@ Public Sub InitTeki1_1_Te44_E_Val1_1_3()
     Dim Kazu1 As Integer
 
     '工程数分
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te44_E_Val1_1_3_MAX
         '位置を消す
         ch_Teki1_1_Te44_E_Val1_1_3_x(Kazu1) = 0
         ch_Teki1_1_Te44_E_Val1_1_3_y(Kazu1) = 0
@@ -246,7 +246,7 @@ End Sub
 Public Sub MoveTeki1_1_Te44_E_Val1_1_3()
     Dim Kazu1 As Integer
 
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te44_E_Val1_1_3_MAX
         '使用中？
         If (ch_Teki1_1_Te44_E_Val1_1_3_active(Kazu1) = 1) Then
 
@@ -293,7 +293,7 @@ Public Sub InitTeki1_1_Te44_E_Val1_1_4()
     Dim Kazu1 As Integer
 
     '工程数分
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te44_E_Val1_1_4_MAX
         '位置を消す
         ch_Teki1_1_Te44_E_Val1_1_4_x(Kazu1) = 0
         ch_Teki1_1_Te44_E_Val1_1_4_y(Kazu1) = 0
@@ -382,7 +382,7 @@ End Sub
 Public Sub MoveTeki1_1_Te44_E_Val1_1_4()
     Dim Kazu1 As Integer
 
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te44_E_Val1_1_4_MAX
         '使用中？
         If (ch_Teki1_1_Te44_E_Val1_1_4_active(Kazu1) = 1) Then
 
@@ -429,7 +429,7 @@ Public Sub InitTeki1_1_Te46_E_Val1_1_0()
     Dim Kazu1 As Integer
 
     '工程数分
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_0_MAX
         '位置を消す
         ch_Teki1_1_Te46_E_Val1_1_0_x(Kazu1) = 0
         ch_Teki1_1_Te46_E_Val1_1_0_y(Kazu1) = 0
@@ -521,7 +521,7 @@ End Sub
 Public Sub MoveTeki1_1_Te46_E_Val1_1_0()
     Dim Kazu1 As Integer
 
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_0_MAX
         '使用中？
         If (ch_Teki1_1_Te46_E_Val1_1_0_active(Kazu1) = 1) Then
 
@@ -568,7 +568,7 @@ Public Sub InitTeki1_1_Te46_E_Val1_1_1()
     Dim Kazu1 As Integer
 
     '工程数分
-    For Kazu1 = 0 To 6
+    For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_1_MAX
         '位置を消す
         ch_Teki1_1_Te46_E_Val1_1_1_x(Kazu1) = 0
         ch_Teki1_1_Te46_E_Val1_1_1_y(Kazu1) = 0

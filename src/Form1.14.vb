@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te46_E_Val1_1_1()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_1_MAX
             If ch_Teki1_1_Te46_E_Val1_1_1_active(Kazu1) = 1 Then
                 ' Each component is rounded on its own by CInt, to the nearest integer with ties
                 ' to even. So with a speed of 40 at 140 degrees, the step is -31 in x and +26 in
@@ -52,7 +52,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_Te46_E_Val1_1_2()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_2_MAX
             ch_Teki1_1_Te46_E_Val1_1_2_x(Kazu1) = 0
             ch_Teki1_1_Te46_E_Val1_1_2_y(Kazu1) = 0
             ch_Teki1_1_Te46_E_Val1_1_2_dx(Kazu1) = 0
@@ -131,7 +131,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te46_E_Val1_1_2()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_2_MAX
             If ch_Teki1_1_Te46_E_Val1_1_2_active(Kazu1) = 1 Then
                 ch_Teki1_1_Te46_E_Val1_1_2_x(Kazu1) += CInt(ch_Teki1_1_Te46_E_Val1_1_2_dx(Kazu1) * Math.Cos(ch_Teki1_1_Te46_E_Val1_1_2_dr(Kazu1)))
                 ch_Teki1_1_Te46_E_Val1_1_2_y(Kazu1) += CInt(ch_Teki1_1_Te46_E_Val1_1_2_dy(Kazu1) * Math.Sin(ch_Teki1_1_Te46_E_Val1_1_2_dr(Kazu1)))
@@ -160,7 +160,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_Te46_E_Val1_1_3()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_3_MAX
             ch_Teki1_1_Te46_E_Val1_1_3_x(Kazu1) = 0
             ch_Teki1_1_Te46_E_Val1_1_3_y(Kazu1) = 0
             ch_Teki1_1_Te46_E_Val1_1_3_dx(Kazu1) = 0
@@ -228,7 +228,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te46_E_Val1_1_3()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_3_MAX
             If ch_Teki1_1_Te46_E_Val1_1_3_active(Kazu1) = 1 Then
                 ch_Teki1_1_Te46_E_Val1_1_3_x(Kazu1) += CInt(ch_Teki1_1_Te46_E_Val1_1_3_dx(Kazu1) * Math.Cos(ch_Teki1_1_Te46_E_Val1_1_3_dr(Kazu1)))
                 ch_Teki1_1_Te46_E_Val1_1_3_y(Kazu1) += CInt(ch_Teki1_1_Te46_E_Val1_1_3_dy(Kazu1) * Math.Sin(ch_Teki1_1_Te46_E_Val1_1_3_dr(Kazu1)))
@@ -254,7 +254,7 @@ Partial Public Class Form1
     End Sub
     Public Sub InitTeki1_1_Te46_E_Val1_1_4()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_4_MAX
             ch_Teki1_1_Te46_E_Val1_1_4_x(Kazu1) = 0
             ch_Teki1_1_Te46_E_Val1_1_4_y(Kazu1) = 0
             ch_Teki1_1_Te46_E_Val1_1_4_dx(Kazu1) = 0
@@ -321,7 +321,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te46_E_Val1_1_4()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te46_E_Val1_1_4_MAX
             If ch_Teki1_1_Te46_E_Val1_1_4_active(Kazu1) = 1 Then
                 ch_Teki1_1_Te46_E_Val1_1_4_x(Kazu1) += CInt(ch_Teki1_1_Te46_E_Val1_1_4_dx(Kazu1) * Math.Cos(ch_Teki1_1_Te46_E_Val1_1_4_dr(Kazu1)))
                 ch_Teki1_1_Te46_E_Val1_1_4_y(Kazu1) += CInt(ch_Teki1_1_Te46_E_Val1_1_4_dy(Kazu1) * Math.Sin(ch_Teki1_1_Te46_E_Val1_1_4_dr(Kazu1)))
@@ -351,7 +351,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_Te47_E_Val1_1_0()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te47_E_Val1_1_0_MAX
             ch_Teki1_1_Te47_E_Val1_1_0_x(Kazu1) = 0
             ch_Teki1_1_Te47_E_Val1_1_0_y(Kazu1) = 0
             ch_Teki1_1_Te47_E_Val1_1_0_dx(Kazu1) = 0
@@ -421,7 +421,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te47_E_Val1_1_0()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te47_E_Val1_1_0_MAX
             If ch_Teki1_1_Te47_E_Val1_1_0_active(Kazu1) = 1 Then
                 ch_Teki1_1_Te47_E_Val1_1_0_x(Kazu1) += CInt(ch_Teki1_1_Te47_E_Val1_1_0_dx(Kazu1) * Math.Cos(ch_Teki1_1_Te47_E_Val1_1_0_dr(Kazu1)))
                 ch_Teki1_1_Te47_E_Val1_1_0_y(Kazu1) += CInt(ch_Teki1_1_Te47_E_Val1_1_0_dy(Kazu1) * Math.Sin(ch_Teki1_1_Te47_E_Val1_1_0_dr(Kazu1)))
@@ -447,7 +447,7 @@ Partial Public Class Form1
     End Sub
     Public Sub InitTeki1_1_Te47_E_Val1_1_1()
         Dim Kazu1 As Integer
-        For Kazu1 = 0 To 6
+        For Kazu1 = 0 To ch_Teki1_1_Te47_E_Val1_1_1_MAX
             ch_Teki1_1_Te47_E_Val1_1_1_x(Kazu1) = 0
             ch_Teki1_1_Te47_E_Val1_1_1_y(Kazu1) = 0
             ch_Teki1_1_Te47_E_Val1_1_1_dx(Kazu1) = 0

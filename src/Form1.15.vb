@@ -41,7 +41,7 @@ Partial Public Class Form1
 
     Sub MoveTeki1_1_Te47_E_Val1_1_1()
         ' Slots 0 to 6, so every per-bullet array must hold at least seven entries.
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_1_MAX
             ' Only active slots move. Inactive ones keep their parked or zeroed position.
             If ch_Teki1_1_Te47_E_Val1_1_1_active(i) = 1 Then
                 ' Each step is speed times the cosine or sine of dr in radians, rounded to a whole
@@ -84,7 +84,7 @@ Partial Public Class Form1
     ''' the x &gt; 0 guard in Move still keeps them out of the hit test.
     ''' </summary>
     Sub InitTeki1_1_Te47_E_Val1_1_2()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_2_MAX
             ch_Teki1_1_Te47_E_Val1_1_2_x(i) = 0
             ch_Teki1_1_Te47_E_Val1_1_2_y(i) = 0
             ch_Teki1_1_Te47_E_Val1_1_2_dx(i) = 0
@@ -173,7 +173,7 @@ Partial Public Class Form1
     ''' Same movement, retirement and hit rules as MoveTeki1_1_Te47_E_Val1_1_1.
     ''' </summary>
     Sub MoveTeki1_1_Te47_E_Val1_1_2()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_2_MAX
             If ch_Teki1_1_Te47_E_Val1_1_2_active(i) = 1 Then
                 ch_Teki1_1_Te47_E_Val1_1_2_x(i) += CInt(ch_Teki1_1_Te47_E_Val1_1_2_dx(i) * Math.Cos(ch_Teki1_1_Te47_E_Val1_1_2_dr(i)))
                 ch_Teki1_1_Te47_E_Val1_1_2_y(i) += CInt(ch_Teki1_1_Te47_E_Val1_1_2_dy(i) * Math.Sin(ch_Teki1_1_Te47_E_Val1_1_2_dr(i)))
@@ -201,7 +201,7 @@ Partial Public Class Form1
     ''' Clears all seven slots and the counter, as in InitTeki1_1_Te47_E_Val1_1_2.
     ''' </summary>
     Sub InitTeki1_1_Te47_E_Val1_1_3()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_3_MAX
             ch_Teki1_1_Te47_E_Val1_1_3_x(i) = 0
             ch_Teki1_1_Te47_E_Val1_1_3_y(i) = 0
             ch_Teki1_1_Te47_E_Val1_1_3_dx(i) = 0
@@ -274,7 +274,7 @@ Partial Public Class Form1
     ''' Same movement, retirement and hit rules as MoveTeki1_1_Te47_E_Val1_1_1.
     ''' </summary>
     Sub MoveTeki1_1_Te47_E_Val1_1_3()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_3_MAX
             If ch_Teki1_1_Te47_E_Val1_1_3_active(i) = 1 Then
                 ch_Teki1_1_Te47_E_Val1_1_3_x(i) += CInt(ch_Teki1_1_Te47_E_Val1_1_3_dx(i) * Math.Cos(ch_Teki1_1_Te47_E_Val1_1_3_dr(i)))
                 ch_Teki1_1_Te47_E_Val1_1_3_y(i) += CInt(ch_Teki1_1_Te47_E_Val1_1_3_dy(i) * Math.Sin(ch_Teki1_1_Te47_E_Val1_1_3_dr(i)))
@@ -302,7 +302,7 @@ Partial Public Class Form1
     ''' Clears all seven slots and the counter, as in InitTeki1_1_Te47_E_Val1_1_2.
     ''' </summary>
     Sub InitTeki1_1_Te47_E_Val1_1_4()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_4_MAX
             ch_Teki1_1_Te47_E_Val1_1_4_x(i) = 0
             ch_Teki1_1_Te47_E_Val1_1_4_y(i) = 0
             ch_Teki1_1_Te47_E_Val1_1_4_dx(i) = 0
@@ -375,7 +375,7 @@ Partial Public Class Form1
     ''' Same movement, retirement and hit rules as MoveTeki1_1_Te47_E_Val1_1_1.
     ''' </summary>
     Sub MoveTeki1_1_Te47_E_Val1_1_4()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te47_E_Val1_1_4_MAX
             If ch_Teki1_1_Te47_E_Val1_1_4_active(i) = 1 Then
                 ch_Teki1_1_Te47_E_Val1_1_4_x(i) += CInt(ch_Teki1_1_Te47_E_Val1_1_4_dx(i) * Math.Cos(ch_Teki1_1_Te47_E_Val1_1_4_dr(i)))
                 ch_Teki1_1_Te47_E_Val1_1_4_y(i) += CInt(ch_Teki1_1_Te47_E_Val1_1_4_dy(i) * Math.Sin(ch_Teki1_1_Te47_E_Val1_1_4_dr(i)))
@@ -403,7 +403,7 @@ Partial Public Class Form1
     ''' Clears all seven slots and the counter, as in InitTeki1_1_Te47_E_Val1_1_2.
     ''' </summary>
     Sub InitTeki1_1_Te48_E_Val1_1_0()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_0_MAX
             ch_Teki1_1_Te48_E_Val1_1_0_x(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_0_y(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_0_dx(i) = 0

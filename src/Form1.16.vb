@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' then tests the survivors against the player ship.
     ''' </summary>
     Sub MoveTeki1_1_Te48_E_Val1_1_0()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_0_MAX
             If ch_Teki1_1_Te48_E_Val1_1_0_active(i) = 1 Then
                 ' CInt rounds to the nearest whole number, so each step is a whole-pixel move in
                 ' the direction set by dr.
@@ -50,7 +50,7 @@ Partial Public Class Form1
     ''' flight disappears at once.
     ''' </summary>
     Sub InitTeki1_1_Te48_E_Val1_1_1()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_1_MAX
             ch_Teki1_1_Te48_E_Val1_1_1_x(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_1_y(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_1_dx(i) = 0
@@ -140,7 +140,7 @@ Partial Public Class Form1
     End Sub
 
     Sub MoveTeki1_1_Te48_E_Val1_1_1()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_1_MAX
             If ch_Teki1_1_Te48_E_Val1_1_1_active(i) = 1 Then
                 ' Same stepping as the first group. Only the starting angle set in Put differs
                 ' between the groups here.
@@ -167,7 +167,7 @@ Partial Public Class Form1
     End Sub
 
     Sub InitTeki1_1_Te48_E_Val1_1_2()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_2_MAX
             ch_Teki1_1_Te48_E_Val1_1_2_x(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_2_y(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_2_dx(i) = 0
@@ -231,7 +231,7 @@ Partial Public Class Form1
     End Sub
 
     Sub MoveTeki1_1_Te48_E_Val1_1_2()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_2_MAX
             If ch_Teki1_1_Te48_E_Val1_1_2_active(i) = 1 Then
                 ch_Teki1_1_Te48_E_Val1_1_2_x(i) += CInt(ch_Teki1_1_Te48_E_Val1_1_2_dx(i) * Math.Cos(ch_Teki1_1_Te48_E_Val1_1_2_dr(i)))
                 ch_Teki1_1_Te48_E_Val1_1_2_y(i) += CInt(ch_Teki1_1_Te48_E_Val1_1_2_dy(i) * Math.Sin(ch_Teki1_1_Te48_E_Val1_1_2_dr(i)))
@@ -256,7 +256,7 @@ Partial Public Class Form1
     End Sub
 
     Sub InitTeki1_1_Te48_E_Val1_1_3()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_3_MAX
             ch_Teki1_1_Te48_E_Val1_1_3_x(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_3_y(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_3_dx(i) = 0
@@ -320,7 +320,7 @@ Partial Public Class Form1
     End Sub
 
     Sub MoveTeki1_1_Te48_E_Val1_1_3()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_3_MAX
             If ch_Teki1_1_Te48_E_Val1_1_3_active(i) = 1 Then
                 ch_Teki1_1_Te48_E_Val1_1_3_x(i) += CInt(ch_Teki1_1_Te48_E_Val1_1_3_dx(i) * Math.Cos(ch_Teki1_1_Te48_E_Val1_1_3_dr(i)))
                 ch_Teki1_1_Te48_E_Val1_1_3_y(i) += CInt(ch_Teki1_1_Te48_E_Val1_1_3_dy(i) * Math.Sin(ch_Teki1_1_Te48_E_Val1_1_3_dr(i)))
@@ -345,7 +345,7 @@ Partial Public Class Form1
     End Sub
 
     Sub InitTeki1_1_Te48_E_Val1_1_4()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_4_MAX
             ch_Teki1_1_Te48_E_Val1_1_4_x(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_4_y(i) = 0
             ch_Teki1_1_Te48_E_Val1_1_4_dx(i) = 0
@@ -410,7 +410,7 @@ Partial Public Class Form1
     End Sub
 
     Sub MoveTeki1_1_Te48_E_Val1_1_4()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te48_E_Val1_1_4_MAX
             If ch_Teki1_1_Te48_E_Val1_1_4_active(i) = 1 Then
                 ch_Teki1_1_Te48_E_Val1_1_4_x(i) += CInt(ch_Teki1_1_Te48_E_Val1_1_4_dx(i) * Math.Cos(ch_Teki1_1_Te48_E_Val1_1_4_dr(i)))
                 ch_Teki1_1_Te48_E_Val1_1_4_y(i) += CInt(ch_Teki1_1_Te48_E_Val1_1_4_dy(i) * Math.Sin(ch_Teki1_1_Te48_E_Val1_1_4_dr(i)))
@@ -439,7 +439,7 @@ Partial Public Class Form1
     ''' group's counter.
     ''' </summary>
     Sub InitTeki1_1_Te49_E_Val1_1_0()
-        For i As Integer = 0 To 6
+        For i As Integer = 0 To ch_Teki1_1_Te49_E_Val1_1_0_MAX
             ch_Teki1_1_Te49_E_Val1_1_0_x(i) = 0
             ch_Teki1_1_Te49_E_Val1_1_0_y(i) = 0
             ch_Teki1_1_Te49_E_Val1_1_0_dx(i) = 0

@@ -75,7 +75,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_Te49_E_Val1_1_0()
 		
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_0_MAX
 			
 			If ch_Teki1_1_Te49_E_Val1_1_0_active(i0) = 1 Then
 				' CInt rounds each step, so the movement stays in whole pixels. At 135 degrees
@@ -123,7 +123,7 @@ Partial Public Class Form1
 	''' </summary>
 	Sub InitTeki1_1_Te49_E_Val1_1_1()
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_1_MAX
 			ch_Teki1_1_Te49_E_Val1_1_1_x(i0) = 0
 			ch_Teki1_1_Te49_E_Val1_1_1_y(i0) = 0
 			
@@ -192,7 +192,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_Te49_E_Val1_1_1()
 		
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_1_MAX
 			
 			If ch_Teki1_1_Te49_E_Val1_1_1_active(i0) = 1 Then
 				ch_Teki1_1_Te49_E_Val1_1_1_x(i0) = ch_Teki1_1_Te49_E_Val1_1_1_x(i0) + CInt(ch_Teki1_1_Te49_E_Val1_1_1_dx(i0) * Math.Cos(ch_Teki1_1_Te49_E_Val1_1_1_dr(i0)))
@@ -227,7 +227,7 @@ Partial Public Class Form1
 	''' </summary>
 	Sub InitTeki1_1_Te49_E_Val1_1_2()
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_2_MAX
 			ch_Teki1_1_Te49_E_Val1_1_2_x(i0) = 0
 			ch_Teki1_1_Te49_E_Val1_1_2_y(i0) = 0
 			
@@ -296,7 +296,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_Te49_E_Val1_1_2()
 		
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_2_MAX
 			
 			If ch_Teki1_1_Te49_E_Val1_1_2_active(i0) = 1 Then
 				ch_Teki1_1_Te49_E_Val1_1_2_x(i0) = ch_Teki1_1_Te49_E_Val1_1_2_x(i0) + CInt(ch_Teki1_1_Te49_E_Val1_1_2_dx(i0) * Math.Cos(ch_Teki1_1_Te49_E_Val1_1_2_dr(i0)))
@@ -331,7 +331,7 @@ Partial Public Class Form1
 	''' </summary>
 	Sub InitTeki1_1_Te49_E_Val1_1_3()
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_3_MAX
 			ch_Teki1_1_Te49_E_Val1_1_3_x(i0) = 0
 			ch_Teki1_1_Te49_E_Val1_1_3_y(i0) = 0
 			
@@ -400,7 +400,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_Te49_E_Val1_1_3()
 		
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_3_MAX
 			
 			If ch_Teki1_1_Te49_E_Val1_1_3_active(i0) = 1 Then
 				ch_Teki1_1_Te49_E_Val1_1_3_x(i0) = ch_Teki1_1_Te49_E_Val1_1_3_x(i0) + CInt(ch_Teki1_1_Te49_E_Val1_1_3_dx(i0) * Math.Cos(ch_Teki1_1_Te49_E_Val1_1_3_dr(i0)))
@@ -435,7 +435,7 @@ Partial Public Class Form1
 	''' </summary>
 	Sub InitTeki1_1_Te49_E_Val1_1_4()
 		Dim i0 As Integer
-		For i0 = 0 To 6
+		For i0 = 0 To ch_Teki1_1_Te49_E_Val1_1_4_MAX
 			ch_Teki1_1_Te49_E_Val1_1_4_x(i0) = 0
 			ch_Teki1_1_Te49_E_Val1_1_4_y(i0) = 0
 			

@@ -14,7 +14,7 @@ Partial Public Class Form1
 
         ' Slots run 0 to 6, so these arrays need at least 7 elements. Only active slots move, but
         ' the off-screen and hit tests run for every slot.
-        For i = 0 To 6
+        For i = 0 To ch_Teki1_1_Te49_E_Val1_1_4_MAX
 
             If ch_Teki1_1_Te49_E_Val1_1_4_active(i) = 1 Then
 
@@ -72,7 +72,7 @@ Partial Public Class Form1
 
         ' The arrays must be allocated with at least 37 elements before this runs. An unallocated
         ' array throws NullReferenceException, and a shorter one throws IndexOutOfRangeException.
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te52_S_Val1_1_0_MAX
 
             ' Zeroed slots sit at (0,0), which the off-screen test keeps and the x > 0 hit guard
             ' ignores.
@@ -268,7 +268,7 @@ Partial Public Class Form1
 
         Dim t1 As Integer
 
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te52_S_Val1_1_0_MAX
 
             If ch_Teki1_1_Te52_S_Val1_1_0_active(i) = 1 Then
 
@@ -363,7 +363,7 @@ Partial Public Class Form1
 
     Sub InitTeki1_1_Te52_S_Val1_1_1()
 
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te52_S_Val1_1_1_MAX
 
             ch_Teki1_1_Te52_S_Val1_1_1_x(i) = 0
             ch_Teki1_1_Te52_S_Val1_1_1_y(i) = 0
@@ -541,7 +541,7 @@ Partial Public Class Form1
 
         Dim t1 As Integer
 
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te52_S_Val1_1_1_MAX
 
             If ch_Teki1_1_Te52_S_Val1_1_1_active(i) = 1 Then
 
@@ -623,7 +623,7 @@ Partial Public Class Form1
 
     Sub InitTeki1_1_Te53_S_Val1_1_0()
 
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te53_S_Val1_1_0_MAX
 
             ch_Teki1_1_Te53_S_Val1_1_0_x(i) = 0
             ch_Teki1_1_Te53_S_Val1_1_0_y(i) = 0

@@ -139,7 +139,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te53_S_Val1_1_0()
         Dim i As Integer
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te53_S_Val1_1_0_MAX
             If (ch_Teki1_1_Te53_S_Val1_1_0_active(i) = 1) Then
                 ' drt counts 1 to 30 and then wraps, giving a 30-frame zigzag period.
                 If (0 <= ch_Teki1_1_Te53_S_Val1_1_0_drt(i) And ch_Teki1_1_Te53_S_Val1_1_0_drt(i) <= 30) Then
@@ -209,7 +209,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_Te53_S_Val1_1_1()
         Dim i As Integer
 
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te53_S_Val1_1_1_MAX
             ch_Teki1_1_Te53_S_Val1_1_1_x(i) = 0
             ch_Teki1_1_Te53_S_Val1_1_1_y(i) = 0
 
@@ -374,7 +374,7 @@ Partial Public Class Form1
 
     Public Sub MoveTeki1_1_Te53_S_Val1_1_1()
         Dim i As Integer
-        For i = 0 To 36
+        For i = 0 To ch_Teki1_1_Te53_S_Val1_1_1_MAX
             If (ch_Teki1_1_Te53_S_Val1_1_1_active(i) = 1) Then
                 If (0 <= ch_Teki1_1_Te53_S_Val1_1_1_drt(i) And ch_Teki1_1_Te53_S_Val1_1_1_drt(i) <= 30) Then
                     ch_Teki1_1_Te53_S_Val1_1_1_drt(i) = ch_Teki1_1_Te53_S_Val1_1_1_drt(i) + 1
@@ -437,7 +437,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_Te55_E_Val1_1_0()
         Dim i As Integer
 
-        For i = 0 To 6
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_0_MAX
             ch_Teki1_1_Te55_E_Val1_1_0_x(i) = 0
             ch_Teki1_1_Te55_E_Val1_1_0_y(i) = 0
 
@@ -540,7 +540,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te55_E_Val1_1_0()
         Dim i As Integer
-        For i = 0 To 6
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_0_MAX
             If (ch_Teki1_1_Te55_E_Val1_1_0_active(i) = 1) Then
                 ch_Teki1_1_Te55_E_Val1_1_0_x(i) = ch_Teki1_1_Te55_E_Val1_1_0_x(i) + CInt(ch_Teki1_1_Te55_E_Val1_1_0_dx(i) * Math.Cos(ch_Teki1_1_Te55_E_Val1_1_0_dr(i)))
                 ch_Teki1_1_Te55_E_Val1_1_0_y(i) = ch_Teki1_1_Te55_E_Val1_1_0_y(i) + CInt(ch_Teki1_1_Te55_E_Val1_1_0_dy(i) * Math.Sin(ch_Teki1_1_Te55_E_Val1_1_0_dr(i)))

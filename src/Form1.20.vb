@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_Te55_E_Val1_1_1()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_1_MAX Step 1
 
             ch_Teki1_1_Te55_E_Val1_1_1_x(i) = 0
             ch_Teki1_1_Te55_E_Val1_1_1_y(i) = 0
@@ -140,7 +140,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_Te55_E_Val1_1_1()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_1_MAX Step 1
 
             If ch_Teki1_1_Te55_E_Val1_1_1_active(i) = 1 Then
                 ch_Teki1_1_Te55_E_Val1_1_1_x(i) = ch_Teki1_1_Te55_E_Val1_1_1_x(i) + CInt(ch_Teki1_1_Te55_E_Val1_1_1_dx(i) * Math.Cos(ch_Teki1_1_Te55_E_Val1_1_1_dr(i)))
@@ -187,7 +187,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_Te55_E_Val1_1_2()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_2_MAX Step 1
 
             ch_Teki1_1_Te55_E_Val1_1_2_x(i) = 0
             ch_Teki1_1_Te55_E_Val1_1_2_y(i) = 0
@@ -288,7 +288,7 @@ Partial Public Class Form1
 
     Public Sub MoveTeki1_1_Te55_E_Val1_1_2()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_2_MAX Step 1
 
             If ch_Teki1_1_Te55_E_Val1_1_2_active(i) = 1 Then
                 ch_Teki1_1_Te55_E_Val1_1_2_x(i) = ch_Teki1_1_Te55_E_Val1_1_2_x(i) + CInt(ch_Teki1_1_Te55_E_Val1_1_2_dx(i) * Math.Cos(ch_Teki1_1_Te55_E_Val1_1_2_dr(i)))
@@ -325,7 +325,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_Te55_E_Val1_1_3()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_3_MAX Step 1
 
             ch_Teki1_1_Te55_E_Val1_1_3_x(i) = 0
             ch_Teki1_1_Te55_E_Val1_1_3_y(i) = 0
@@ -429,7 +429,7 @@ Partial Public Class Form1
 
     Public Sub MoveTeki1_1_Te55_E_Val1_1_3()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_3_MAX Step 1
 
             If ch_Teki1_1_Te55_E_Val1_1_3_active(i) = 1 Then
                 ch_Teki1_1_Te55_E_Val1_1_3_x(i) = ch_Teki1_1_Te55_E_Val1_1_3_x(i) + CInt(ch_Teki1_1_Te55_E_Val1_1_3_dx(i) * Math.Cos(ch_Teki1_1_Te55_E_Val1_1_3_dr(i)))
@@ -465,7 +465,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_Te55_E_Val1_1_4()
 
-        For i = 0 To 6 Step 1
+        For i = 0 To ch_Teki1_1_Te55_E_Val1_1_4_MAX Step 1
 
             ch_Teki1_1_Te55_E_Val1_1_4_x(i) = 0
             ch_Teki1_1_Te55_E_Val1_1_4_y(i) = 0

@@ -116,7 +116,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_0_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_0_x(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_0_y(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_0_dx(j, i) = 0
@@ -191,7 +191,7 @@ Partial Public Class Form1
         Dim j As Integer
         Dim k As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_0_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_0_active(j, i) = 1 Then
                     k = j
                     ch_Teki1_1_L_Val1_8_b_1_1_0_x(k, i) = ch_Teki1_1_L_Val1_8_b_1_1_0_x(k, i) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_0_dx(j, i) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_0_dr(j, i)))
@@ -229,7 +229,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_1_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_1_x(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_1_y(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_1_dx(j, i) = 0
@@ -299,7 +299,7 @@ Partial Public Class Form1
         Dim j As Integer
         Dim k As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_1_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_1_active(j, i) = 1 Then
                     k = j
                     ch_Teki1_1_L_Val1_8_b_1_1_1_x(k, i) = ch_Teki1_1_L_Val1_8_b_1_1_1_x(k, i) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_1_dx(j, i) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_1_dr(j, i)))
@@ -334,7 +334,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_2_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_2_x(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_2_y(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_2_dx(j, i) = 0
@@ -399,7 +399,7 @@ Partial Public Class Form1
         Dim j As Integer
         Dim k As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_2_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_2_active(j, i) = 1 Then
                     k = j
                     ch_Teki1_1_L_Val1_8_b_1_1_2_x(k, i) = ch_Teki1_1_L_Val1_8_b_1_1_2_x(k, i) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_2_dx(j, i) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_2_dr(j, i)))
@@ -437,7 +437,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For j = 0 To ch_Teki1_1_MAX
-            For i = 0 To 6
+            For i = 0 To ch_Teki1_1_L_Val1_8_b_1_1_3_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_3_x(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_3_y(j, i) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_3_dx(j, i) = 0

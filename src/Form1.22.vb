@@ -28,7 +28,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_3()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_3_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_3_active(kz0, kz1) = 1 Then
                     ' CInt rounds to the nearest integer, with ties going to the even number. A
                     ' per-frame step is therefore whole pixels, and small components can round to
@@ -71,7 +71,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_L_Val1_8_b_1_1_4()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_4_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_4_dx(kz0, kz1) = 0
@@ -125,7 +125,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_4()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_4_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_4_active(kz0, kz1) = 1 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_4_x(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_4_dx(kz0, kz1) * (Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_4_dr(kz0, kz1))))
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_4_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_4_dr(kz0, kz1))))
@@ -151,7 +151,7 @@ Partial Public Class Form1
     End Sub 'MoveTeki1_1_L_Val1_8_b_1_1_4
     Public Sub InitTeki1_1_L_Val1_8_b_1_1_5()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_5_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_5_dx(kz0, kz1) = 0
@@ -191,7 +191,7 @@ Partial Public Class Form1
     End Sub 'SetTeki1_1_L_Val1_8_b_1_1_5
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_5()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_5_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_5_active(kz0, kz1) = 1 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_5_x(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dx(kz0, kz1) * (Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(kz0, kz1))))
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(kz0, kz1))))
@@ -217,7 +217,7 @@ Partial Public Class Form1
     End Sub 'MoveTeki1_1_L_Val1_8_b_1_1_5
     Public Sub InitTeki1_1_L_Val1_8_b_1_1_6()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_6_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_6_dx(kz0, kz1) = 0
@@ -257,7 +257,7 @@ Partial Public Class Form1
     End Sub 'SetTeki1_1_L_Val1_8_b_1_1_6
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_6()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_6_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_6_active(kz0, kz1) = 1 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_6_x(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dx(kz0, kz1) * (Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(kz0, kz1))))
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(kz0, kz1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dy(kz0, kz1) * (Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(kz0, kz1))))
@@ -283,7 +283,7 @@ Partial Public Class Form1
     End Sub 'MoveTeki1_1_L_Val1_8_b_1_1_6
     Public Sub InitTeki1_1_L_Val1_8_b_1_1_7()
         For kz0 As Integer = 0 To ch_Teki1_1_MAX
-            For kz1 As Integer = 0 To 6
+            For kz1 As Integer = 0 To ch_Teki1_1_L_Val1_8_b_1_1_7_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_7_x(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_7_y(kz0, kz1) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_7_dx(kz0, kz1) = 0

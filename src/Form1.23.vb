@@ -20,7 +20,7 @@ Partial Public Class Form1
         Dim j As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_L_Val1_8_b_1_1_7_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_7_active(i, j) = 1 Then
                     ' CInt rounds the scaled step, so each frame moves a whole number of pixels
                     ' along the dr angle.
@@ -62,7 +62,7 @@ Partial Public Class Form1
         Dim j As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_L_Val1_8_b_1_1_8_MAX
                 ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, j) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, j) = 0
                 ch_Teki1_1_L_Val1_8_b_1_1_8_dx(i, j) = 0
@@ -115,7 +115,7 @@ Partial Public Class Form1
         Dim j As Integer
 
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 6
+            For j = 0 To ch_Teki1_1_L_Val1_8_b_1_1_8_MAX
                 If ch_Teki1_1_L_Val1_8_b_1_1_8_active(i, j) = 1 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_8_x(i, j) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_8_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_8_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_8_y(i, j) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_8_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_8_dr(i, j)))

@@ -450,7 +450,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_M_Val1_1_0()
         For cnt1 As Integer = 0 To ch_Teki1_1_MAX
-            For cnt2 As Integer = 0 To 6
+            For cnt2 As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                 ' B1280 + 2550 parks each value far to the right of the screen.
                 ch_Teki1_1_M_Val1_1_0_x(cnt1, cnt2) = B1280 + 2550
                 ' The / operator divides in floating point and CInt then rounds half to even. With

@@ -65,7 +65,7 @@ Partial Public Class Form1
         ' The loops run to ch_Teki1_1_MAX (55) and to 6 inclusive. Every bullet array must be
         ' allocated to at least (55, 6).
         For Kazu0 = 0 To ch_Teki1_1_MAX
-            For Kazu1 = 0 To 6
+            For Kazu1 = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                 If ch_Teki1_1_M_Val1_1_0_active(Kazu0, Kazu1) = 1 Then
                     ' The counter is raised before the phase checks, so a new bullet starts at 1
                     ' and the PI * 0.5 set when it was fired never moves it.

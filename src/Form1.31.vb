@@ -148,7 +148,7 @@ Partial Public Class Form1
         ' Only enemies 0 to 19 are checked. The inner loop calls the spawn three times per enemy
         ' per tick, and only while Rt1_1 is between 16 and 30 inclusive.
         For a1 = 0 To 20 - 1
-            For b1 = 0 To 2
+            For b1 = 0 To ch_Teki1_1_E_K_Val0_1_0_MAX
                 If ch_Teki1_1_Px(a1) <= B1280 - 60 Then
                     If ch_Teki1_1_Rt1_1(a1) >= 16 And ch_Teki1_1_Rt1_1(a1) <= 30 Then
                         PutTeki1_1_E_K_Val0_1_0(a1, b1)

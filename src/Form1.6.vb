@@ -319,7 +319,7 @@ Partial Public Class Form1
         ' the lock markers.
         For ii = 0 To ch_Teki1_1_MAX
             '有限loop
-            For jj = 0 To 0
+            For jj = 0 To ch_Item1_1_MAX
                 '有限loop
                 ch_Item1_1_x(ii, jj) = -111 * 50
                 ch_Item1_1_y(ii, jj) = 111 * 50
@@ -336,7 +336,7 @@ Partial Public Class Form1
         ' bound of at least 7. Coins start at the same point as items.
         For ii = 0 To ch_Teki1_1_MAX
             '有限loop
-            For jj = 0 To 7
+            For jj = 0 To ch_CoinItem1_1_MAX
                 '有限loop
                 ch_CoinItem1_1_x(ii, jj) = -111 * 50
                 ch_CoinItem1_1_y(ii, jj) = 111 * 50

@@ -50,7 +50,7 @@ Partial Public Class Form1
 
     Public Sub InitKumo1_1_0()
         ' The arrays must already hold at least 16 entries, since index 15 is used.
-        For i As Integer = 0 To 15
+        For i As Integer = 0 To ch_Kumo1_1_0_MAX
             ch_Kumo1_1_0_Px(i) = -2550
             ch_Kumo1_1_0_Py(i) = -5550
             ch_Kumo1_1_0_Dx(i) = 0
@@ -66,7 +66,7 @@ Partial Public Class Form1
         ' InitKumo1_1_0.
         If m_Back_No = 1 Or m_Back_No = 2 Then
             Dim m_Rnd As Random = s_KumoRnd
-            For i As Integer = 0 To 15
+            For i As Integer = 0 To ch_Kumo1_1_0_MAX
                 If ch_Kumo1_1_0_Active(i) = 0 Then
                     ch_Kumo1_1_0_Px(i) = B1280 + 100
                     ' Random.Next(n) gives 0 to n-1, so Py spans -120 to 229 and Dx spans -30 to
@@ -92,7 +92,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub InitKumo1_1_1()
-        For i As Integer = 0 To 15
+        For i As Integer = 0 To ch_Kumo1_1_1_MAX
             ch_Kumo1_1_1_Px(i) = -2550
             ch_Kumo1_1_1_Py(i) = -5550
             ch_Kumo1_1_1_Dx(i) = 0
@@ -105,7 +105,7 @@ Partial Public Class Form1
     Public Sub MoveKumo1_1_1() '雲1_1_1の移動。夜空の星用なので未登録
         If m_Back_No = 1 Or m_Back_No = 2 Then
             Dim m_Rnd As Random = s_KumoRnd
-            For i As Integer = 0 To 15
+            For i As Integer = 0 To ch_Kumo1_1_1_MAX
                 If ch_Kumo1_1_1_Active(i) = 0 Then
                     ch_Kumo1_1_1_Px(i) = B1280 + 100
                     ' Py spans 400 to 619 here, below the band used by Kumo1_1_0. The rest matches
@@ -388,7 +388,7 @@ Partial Public Class Form1
             ' and only x at or below B1280-300 counts. A hit sets both the bonbon flag and the
             ' shot's flag against enemy j.
             For j As Integer = 0 To ch_Teki1_1_MAX
-                For k As Integer = 0 To 6
+                For k As Integer = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                     If ch_Teki1_1_M_Val1_1_0_x(j, k) <= B1280 - 300 And
                     ch_Jiki1_1_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(j, k) - 10 And
                     ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_M_Val1_1_0_x(j, k) + 40 And

@@ -252,7 +252,7 @@ Partial Public Class Form1
         Dim c2_1, c1_1, c1_2 As Integer
 
         For c2_1 = 0 To ch_Teki1_1_MAX
-            For c1_1 = 0 To 0
+            For c1_1 = 0 To ch_Item1_1_MAX
                 ch_Item1_1_x(c2_1, c1_1) = -5550
                 ch_Item1_1_y(c2_1, c1_1) = +5550
                 ch_Item1_1_dx(c2_1, c1_1) = 0
@@ -271,7 +271,7 @@ Partial Public Class Form1
         Dim c1_1, c2_1, c1_2 As Integer
 
         For c2_1 = 0 To ch_Teki1_1_MAX
-            For c1_1 = 0 To 0
+            For c1_1 = 0 To ch_Item1_1_MAX
                 ' An item drops only on the frame when BonBon_Cnt equals exactly 18, and only if
                 ' this enemy's item slot is free.
                 If (ch_Item1_1_Active(c2_1, c1_1) = 0) And (ch_Teki1_1_BonBon_Cnt(c2_1) = 18) Then
@@ -351,7 +351,7 @@ Partial Public Class Form1
         Dim c2_1, c1_1, c1_2 As Integer
 
         For c2_1 = 0 To ch_Teki1_1_MAX
-            For c1_1 = 0 To 7
+            For c1_1 = 0 To ch_CoinItem1_1_MAX
                 ch_CoinItem1_1_x(c2_1, c1_1) = -5550
                 ch_CoinItem1_1_y(c2_1, c1_1) = +5550
                 ch_CoinItem1_1_dx(c2_1, c1_1) = 0
@@ -371,7 +371,7 @@ Partial Public Class Form1
         Dim ran1_1 As New Random
 
         For c2_1 = 0 To ch_Teki1_1_MAX
-            For c1_1 = 0 To 7
+            For c1_1 = 0 To ch_CoinItem1_1_MAX
                 ' Coins burst only on the frame when BonBon_Cnt equals exactly 20, two frames
                 ' after the item drop. Every free coin slot of that enemy fires at once.
                 If (ch_CoinItem1_1_Active(c2_1, c1_1) = 0) And (ch_Teki1_1_BonBon_Cnt(c2_1) = 20) Then
