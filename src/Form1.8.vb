@@ -174,7 +174,7 @@ Partial Public Class Form1
                         End If
                         '-------------------------------------
                         If (sp_bl_1y_Ray2_ww1_x(rm3, rm4) > (2080)) Or (sp_bl_1y_Ray2_ww1_x(rm3, rm4) < (-800)) Or _
-                        (sp_bl_1y_Ray2_ww1_y(rm3, rm4) > (1280 - 112)) Or (sp_bl_1y_Ray2_ww1_y(rm3, rm4) < (0 - 100)) Then
+                        (sp_bl_1y_Ray2_ww1_y(rm3, rm4) > (B1280 - 112)) Or (sp_bl_1y_Ray2_ww1_y(rm3, rm4) < (0 - 100)) Then
                             sp_bl_1y_Ray2_ww1_active(rm3, rm4) = 0
                             sp_bl_1y_Ray2_ww1_x(rm3, rm4) = -1550
                             sp_bl_1y_Ray2_ww1_y(rm3, rm4) = -3550
@@ -183,7 +183,7 @@ Partial Public Class Form1
                             ' segment 19 has been parked by a hit, the next segment to leave the
                             ' screen releases the volley.
                             If (sp_bl_1y_Ray2_ww1_x(rm3, 19) > (2080)) Or (sp_bl_1y_Ray2_ww1_x(rm3, 19) < (-800)) Or _
-                            (sp_bl_1y_Ray2_ww1_y(rm3, 19) > (1280 - 112)) Or (sp_bl_1y_Ray2_ww1_y(rm3, 19) < (0 - 100)) Then
+                            (sp_bl_1y_Ray2_ww1_y(rm3, 19) > (B1280 - 112)) Or (sp_bl_1y_Ray2_ww1_y(rm3, 19) < (0 - 100)) Then
                                 bl_Ray2_ww1_Set_Active(rm3) = 0
                                 bl_Ray2_ww1_St(rm3) = -1
                                 If rm3 >= 0 Then
