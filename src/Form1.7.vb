@@ -65,14 +65,13 @@ Partial Public Class Form1
         ' the same call that finds it free, so all 16 slots enter together on the first call after
         ' InitKumo1_1_0.
         If m_Back_No = 1 Or m_Back_No = 2 Then
-            Dim m_Rnd As Random = s_KumoRnd
             For i As Integer = 0 To ch_Kumo1_1_0_MAX
                 If ch_Kumo1_1_0_Active(i) = 0 Then
                     ch_Kumo1_1_0_Px(i) = B1280 + 100
                     ' Random.Next(n) gives 0 to n-1, so Py spans -120 to 229 and Dx spans -30 to
                     ' -111.
-                    ch_Kumo1_1_0_Py(i) = m_Rnd.Next(350) - 120
-                    ch_Kumo1_1_0_Dx(i) = -m_Rnd.Next(82) - 30
+                    ch_Kumo1_1_0_Py(i) = s_KumoRnd.Next(350) - 120
+                    ch_Kumo1_1_0_Dx(i) = -s_KumoRnd.Next(82) - 30
                     ch_Kumo1_1_0_Dy(i) = 0
                     ch_Kumo1_1_0_Drt(i) = 0
                     ch_Kumo1_1_0_Dr(i) = 0
@@ -104,14 +103,13 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveKumo1_1_1() '雲1_1_1の移動。夜空の星用なので未登録
         If m_Back_No = 1 Or m_Back_No = 2 Then
-            Dim m_Rnd As Random = s_KumoRnd
             For i As Integer = 0 To ch_Kumo1_1_1_MAX
                 If ch_Kumo1_1_1_Active(i) = 0 Then
                     ch_Kumo1_1_1_Px(i) = B1280 + 100
                     ' Py spans 400 to 619 here, below the band used by Kumo1_1_0. The rest matches
                     ' MoveKumo1_1_0.
-                    ch_Kumo1_1_1_Py(i) = m_Rnd.Next(220) + 400
-                    ch_Kumo1_1_1_Dx(i) = -m_Rnd.Next(82) - 30
+                    ch_Kumo1_1_1_Py(i) = s_KumoRnd.Next(220) + 400
+                    ch_Kumo1_1_1_Dx(i) = -s_KumoRnd.Next(82) - 30
                     ch_Kumo1_1_1_Dy(i) = 0
                     ch_Kumo1_1_1_Drt(i) = 0
                     ch_Kumo1_1_1_Dr(i) = 0
