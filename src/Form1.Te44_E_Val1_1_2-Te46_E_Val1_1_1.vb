@@ -2,8 +2,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The enemy slots whose fire patterns Form1.13 reads through a name: Te44 is enemy 44 and
-    ''' Te46 is enemy 46, the same slots that Form1.12 and Form1.14 index by number.
+    ''' The enemy slots whose fire patterns this file reads through a name: Te44 is enemy 44 and
+    ''' Te46 is enemy 46, the same slots that the other Te44 and Te46 routines index by number.
     ''' </summary>
     Enum E_Val1_1
         Te44 = 44
