@@ -91,8 +91,8 @@ Partial Public Class Form1
 
         '   Teki
         For i As Integer = 0 To 19
-            ' Only active shots move, but the despawn and hit tests below run for every slot, idle
-            ' ones included.
+            ' Only active shots move and are cleared, but the hit test below runs for every slot,
+            ' idle ones included.
             For j As Integer = 0 To ch_Teki1_1_E_K_Val0_1_0_MAX
                 '   移動
                 If (ch_Teki1_1_E_K_Val0_1_0_active(i, j) = 1) Then
@@ -102,7 +102,7 @@ Partial Public Class Form1
                 End If
 
                 '   消去
-                If (ch_Teki1_1_E_K_Val0_1_0_x(i, j) <= -60 Or ch_Teki1_1_E_K_Val0_1_0_x(i, j) >= B1280 + 0 Or ch_Teki1_1_E_K_Val0_1_0_y(i, j) <= -60 Or ch_Teki1_1_E_K_Val0_1_0_y(i, j) >= B720 + 60) Then
+                If (ch_Teki1_1_E_K_Val0_1_0_active(i, j) = 1 And (ch_Teki1_1_E_K_Val0_1_0_x(i, j) <= -60 Or ch_Teki1_1_E_K_Val0_1_0_x(i, j) >= B1280 + 0 Or ch_Teki1_1_E_K_Val0_1_0_y(i, j) <= -60 Or ch_Teki1_1_E_K_Val0_1_0_y(i, j) >= B720 + 60)) Then
                     ch_Teki1_1_E_K_Val0_1_0_x(i, j) = -5550
                     ch_Teki1_1_E_K_Val0_1_0_y(i, j) = -5550
                     ch_Teki1_1_E_K_Val0_1_0_dx(i, j) = 0
@@ -143,8 +143,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_E_Val0_1_0()
         '   通常弾
         For i As Integer = 0 To ch_Teki1_1_MAX
-            ' Five shots per enemy. The move routine uses slot 4 as the marker for the whole
-            ' burst.
+            ' Five shots per enemy.
             For j As Integer = 0 To ch_Teki1_1_E_Val0_1_0_MAX
                 ' Idle slots start at 0 here rather than -5550. The x > 0 hit guard still excludes
                 ' them, and 0 is inside the despawn bounds.
@@ -220,10 +219,8 @@ Partial Public Class Form1
                 End If
 
                 '   消去
-                If (ch_Teki1_1_E_Val0_1_0_x(i, 4) <= -30 Or ch_Teki1_1_E_Val0_1_0_x(i, 4) >= B1280 + 30 Or ch_Teki1_1_E_Val0_1_0_y(i, 4) <= -60 Or ch_Teki1_1_E_Val0_1_0_y(i, 4) >= B720 + 60) Then
-                    ' The test reads slot 4, the last shot of the burst, for every j. The whole
-                    ' burst is cleared together once that shot leaves, and earlier shots keep
-                    ' moving until then.
+                If (ch_Teki1_1_E_Val0_1_0_active(i, j) = 1 And (ch_Teki1_1_E_Val0_1_0_x(i, j) <= -30 Or ch_Teki1_1_E_Val0_1_0_x(i, j) >= B1280 + 30 Or ch_Teki1_1_E_Val0_1_0_y(i, j) <= -60 Or ch_Teki1_1_E_Val0_1_0_y(i, j) >= B720 + 60)) Then
+                    ' Each active shot is cleared once it leaves, and the counter restarts.
                     ch_Teki1_1_E_Val0_1_0_x(i, j) = -5550
                     ch_Teki1_1_E_Val0_1_0_y(i, j) = -5550
                     ch_Teki1_1_E_Val0_1_0_dx(i, j) = 0

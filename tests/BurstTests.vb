@@ -13,13 +13,19 @@ Public Class BurstTests
             Tick(game)
             Dim families() As String = {"ch_Teki1_1_E_Val1_1_0_active", "ch_Teki1_1_L_Val1_8_b_1_1_0_active"}
             Dim seen() As List(Of Integer) = {New List(Of Integer), New List(Of Integer)}
+            Dim lastShot As New List(Of Integer)
             For t As Integer = 1 To 200
                 Tick(game)
                 For f As Integer = 0 To 1
                     Dim active(,) As Integer = CType(GetValue(game, families(f)), Integer(,))
                     seen(f).Add(Enumerable.Range(0, 7).Count(Function(j) active(55, j) = 1))
                 Next
+                lastShot.Add(CType(GetValue(game, "ch_Teki1_1_E_Val0_1_0_active"), Integer(,))(55, 4))
             Next
+            ' E_Val0_1_0's last shot, slot 4, fires, leaves and fires again.
+            Dim fired As Integer = lastShot.IndexOf(1)
+            Dim left As Integer = lastShot.IndexOf(0, Math.Max(fired, 0))
+            Assert.True(fired >= 0 And left >= 0 AndAlso lastShot.IndexOf(1, left) >= 0, "E_Val0_1_0: no second burst")
             ' Each family: a full burst, then none in flight, then a new burst.
             For f As Integer = 0 To 1
                 Dim full As Integer = seen(f).IndexOf(7)
